@@ -36,8 +36,6 @@ Partial Class DCshow64_Config
             SerialPort.StopBits = StopBits.Two
             SerialPort.Handshake = Handshake.None
             SerialPort.ReadBufferSize = 64
-            SerialPort.ReceivedBytesThreshold = 1
-            SerialPort.DiscardNull = False
 
 
             SerialPort.Open()

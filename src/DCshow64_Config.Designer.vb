@@ -158,7 +158,6 @@ Partial Class DCshow64_Config
         'SerialPort
         '
         Me.SerialPort.BaudRate = 57600
-        Me.SerialPort.ParityReplace = CType(0, Byte)
         Me.SerialPort.ReadBufferSize = 64
         Me.SerialPort.ReadTimeout = 500
         Me.SerialPort.StopBits = System.IO.Ports.StopBits.Two
