@@ -44,6 +44,10 @@ Partial Class DCshow64_Config
 
         Catch ex As System.InvalidOperationException
             MsgBox("Unable to open COM port.")
+        Catch ex As System.UnauthorizedAccessException
+            MsgBox("Unable to open COM port.")
+        Catch ex As System.IO.IOException
+            MsgBox("Unable to open COM port.")
         End Try
 
     End Sub

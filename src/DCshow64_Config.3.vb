@@ -178,14 +178,14 @@ Partial Class DCshow64_Config
         Return (source * &H2000)
     End Function
 
-    ' Decodes high & low bytes and returns value of Current Limit (range 0-7)
+    ' Decodes high & low bytes and returns value of Current Limit (range 0-6, as in the limit lists)
     Public Function Decode_ILimit(ByVal HighB As Byte, ByVal LowB As Byte) As Byte
         Dim tempData As UInt16 = Make16(HighB, LowB) And &HE000
 
         If (tempData = 0) Then Return 0
 
         tempData = (tempData / &H2000)
-        If (tempData > 7) Then tempData = 7
+        If (tempData > 6) Then tempData = 6
         If (tempData < 0) Then tempData = 0
         Return tempData
     End Function
@@ -199,14 +199,14 @@ Partial Class DCshow64_Config
         Return (source + 1) * &H800
     End Function
 
-    ' Decodes high & low bytes and returns value of Mode (range 0-7)
+    ' Decodes high & low bytes and returns value of Mode (range 0-3, as in the mode lists)
     Public Function Decode_Mode(ByVal HighB As Byte, ByVal LowB As Byte) As Byte
         Dim tempData As UInt16 = Make16(HighB, LowB) And &H3800
 
         If (tempData = 0) Then Return 0
 
         tempData = (tempData / &H800) - 1
-        If (tempData > 7) Then tempData = 7
+        If (tempData > 3) Then tempData = 3
         If (tempData < 0) Then tempData = 0
         Return tempData
     End Function
@@ -220,9 +220,9 @@ Partial Class DCshow64_Config
 
     ' Decodes the scaling byte (range 0-255) and returns Scaling Resolution (range 0-100%)
     Public Function Decode_Scale(ByVal input As Byte) As Byte
-        ' Callers pass the high byte only. 127 gives 49.8, rounded to 50; 0 and 1 give 0, below
-        ' the Scale inputs' minimum of 1.
-        Return (input / 255) * 100
+        ' Callers pass the high byte only. 127 gives 49.8, rounded to 50; 0 and 1 give 1, the
+        ' Scale inputs' minimum.
+        Return Math.Max((input / 255) * 100, 1)
     End Function
 
 End Class

@@ -170,11 +170,11 @@ Partial Class DCshow64_Config
         ' Settings words arrive low byte first, so the odd index is passed as the high byte. The
         ' channel is clamped to 1-512, within the inputs' range.
         Out1LevCh.Value = Decode_DMX_Chan(DataRecBuffer(7), DataRecBuffer(6))
-        ' Decode_Mode can return up to 6, while the mode lists hold indices 0-3. A change here
-        ' raises Out1Mode_SelectedIndexChanged.
+        ' Decode_Mode returns 0-3, the mode lists' indices. A change here raises
+        ' Out1Mode_SelectedIndexChanged.
         Out1Mode.SelectedIndex = Decode_Mode(DataRecBuffer(5), DataRecBuffer(4))
         Out1Curve.SelectedIndex = Decode_Curve(DataRecBuffer(7), DataRecBuffer(6))
-        ' Decode_ILimit can return 7, while the limit lists hold indices 0-6.
+        ' Decode_ILimit returns 0-6, the limit lists' indices.
         Out1ILim.SelectedIndex = Decode_ILimit(DataRecBuffer(7), DataRecBuffer(6))
 
         ' byte 9 represents the Output 1 Scaling Resolution.

@@ -30,6 +30,21 @@ Public Class JobTests
             Assert.Equal("Port is Open", form.ComStatus.Text)
             Assert.True(form.SerialPort.IsOpen)
             Assert.Equal(Port, form.SerialPort.PortName)
+            ' A listed port that has since been unplugged gives a message, not a crash.
+            Dim messages As Integer = 0
+            Using closer As New Timer With {.Interval = 100}
+                AddHandler closer.Tick, Sub()
+                                            For Each shown In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                                messages += 1
+                                                shown.Close()
+                                            Next
+                                        End Sub
+                closer.Start()
+                form.listCOM.Items.Add("/dev/ttyUSB9")
+                form.listCOM.SelectedItem = "/dev/ttyUSB9"
+            End Using
+            Assert.Equal(1, messages)
+            Assert.False(form.SerialPort.IsOpen)
             form.Close()
             Assert.False(form.SerialPort.IsOpen)
         End Using
@@ -56,6 +71,25 @@ Public Class JobTests
             Assert.Equal(61D, form.Out3Scale.Value)
             Assert.True(form.GlobalBox.Visible)
             Assert.True(form.Out4Box.Visible)
+            ' Card 3, once set by a packet with every settings bit on and output 1's scale byte 0,
+            ' answers with a mode, limit and scale beyond the lists and inputs: their nearest
+            ' entries show.
+            Dim packet(29) As Byte
+            packet(1) = &H83
+            For i = 2 To 27
+                packet(i) = &HFF
+            Next
+            packet(3) = &HEF
+            packet(9) = 0
+            packet(28) = &H55
+            packet(29) = &H55
+            form.SerialPort.Write(packet, 0, 30)
+            Threading.Thread.Sleep(250)
+            form.SerialPort.DiscardInBuffer()
+            form.CardNum.SelectedIndex = 3
+            Assert.Equal(3, form.Out1Mode.SelectedIndex)
+            Assert.Equal(6, form.Out1ILim.SelectedIndex)
+            Assert.Equal(1D, form.Out1Scale.Value)
             form.Close()
         End Using
     End Sub
