@@ -61,7 +61,7 @@ Partial Class DCshow64_Config
         '   (Those sections need to be retrieved by Querying and then
         '   updating UI, and sending the merged result back to the card.)
 
-        If PacketType > 3 Then PacketType = 3
+        If PacketType > PACKET_TYPE3 Then PacketType = PACKET_TYPE3
         If PacketType < 0 Then PacketType = 0
 
         ' Card list indices 1-16 give &H81-&H90; the placeholder index 0 would give &H80.
@@ -134,7 +134,7 @@ Partial Class DCshow64_Config
         Amps4.Text = CStr(Make16(DataRecBuffer(45), DataRecBuffer(46)) / 10) + "A"
         Ftemp4.Text = CStr(Make16(DataRecBuffer(47), DataRecBuffer(48)) / 10) + "ºF"
 
-        If (CardType = 0) Then 'Unidir4 card; disable Dir Chan box.
+        If (CardType = CARD_UNIDIR4) Then 'Unidir4 card; disable Dir Chan box.
             Out1DirCh.Enabled = False
             Out2DirCh.Enabled = False
             Out3DirCh.Enabled = False
@@ -370,7 +370,7 @@ Partial Class DCshow64_Config
         '    Send UI settings to the card as a packet of type 1,
         '    then read the card's reply.
 
-        Call SendConfigPacket(1)
+        Call SendConfigPacket(PACKET_SET)
 
         ' The decoded reply replaces the UI values with those in the card's answer.
         Call RecConfigPacket()
@@ -395,7 +395,7 @@ Partial Class DCshow64_Config
         If (CardNum.SelectedIndex) Then
             ' The index is used as a Boolean, so any card but the placeholder is queried; the
             ' reply then overwrites the UI.
-            Call SendConfigPacket(0)
+            Call SendConfigPacket(PACKET_QUERY)
             Call RecConfigPacket()
         End If
 
