@@ -7,16 +7,14 @@ Partial Class DCshow64_Config
         input = (input >> 8) And 255
 
         ' After the shift the value is at most 255 and fits a Byte; &H1234 gives &H12.
-        Dim tempByte As Byte = input
-        HighByte = tempByte
+        HighByte = input
     End Function
 
     Public Function LowByte(ByVal input As UInt16) As Byte
         '  Breaks input 16-bit value into low-order byte.
 
         ' AND with 255 to mask off all bits except those 1's
-        Dim tempByte As Byte = (input And 255)
-        LowByte = tempByte
+        LowByte = (input And 255)
     End Function
 
     Public Function Make16(ByVal HighB As Byte, ByVal LowB As Byte) As UInt16

@@ -310,9 +310,7 @@ Partial Class DCshow64_Config
         Dim tempCardType As Byte
         Dim c As Byte = 0
         Dim TestString As String = ""
-        Dim tempByteArray(64) As Byte
         Dim ComErrorCount As Byte = 5
-        'Declarations for serial port receive buffer (temp)
 
 
         Call ClearRecDebugString()
